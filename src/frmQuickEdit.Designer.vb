@@ -51,7 +51,7 @@ Partial Class frmQuickEdit
         Me.optFrontTitleText.Location = New System.Drawing.Point(110, 12)
         Me.optFrontTitleText.Multiline = True
         Me.optFrontTitleText.Name = "optFrontTitleText"
-        Me.optFrontTitleText.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.optFrontTitleText.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.optFrontTitleText.Size = New System.Drawing.Size(330, 40)
         Me.optFrontTitleText.TabIndex = 1
         Me.optFrontTitleText.WordWrap = False
@@ -72,7 +72,7 @@ Partial Class frmQuickEdit
         Me.optMiddleImageText.Location = New System.Drawing.Point(110, 58)
         Me.optMiddleImageText.Multiline = True
         Me.optMiddleImageText.Name = "optMiddleImageText"
-        Me.optMiddleImageText.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.optMiddleImageText.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.optMiddleImageText.Size = New System.Drawing.Size(330, 80)
         Me.optMiddleImageText.TabIndex = 3
         Me.optMiddleImageText.WordWrap = False
@@ -93,7 +93,7 @@ Partial Class frmQuickEdit
         Me.optBottomTitleText.Location = New System.Drawing.Point(110, 144)
         Me.optBottomTitleText.Multiline = True
         Me.optBottomTitleText.Name = "optBottomTitleText"
-        Me.optBottomTitleText.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.optBottomTitleText.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.optBottomTitleText.Size = New System.Drawing.Size(330, 40)
         Me.optBottomTitleText.TabIndex = 5
         Me.optBottomTitleText.WordWrap = False
@@ -114,7 +114,7 @@ Partial Class frmQuickEdit
         Me.optSideTitleText.Location = New System.Drawing.Point(110, 190)
         Me.optSideTitleText.Multiline = True
         Me.optSideTitleText.Name = "optSideTitleText"
-        Me.optSideTitleText.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.optSideTitleText.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.optSideTitleText.Size = New System.Drawing.Size(330, 40)
         Me.optSideTitleText.TabIndex = 7
         Me.optSideTitleText.WordWrap = False
