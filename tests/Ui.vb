@@ -124,10 +124,10 @@ Friend Module Ui
         Return f.Controls.OfType(Of Button)().First(Function(b) b.Text = text)
     End Function
 
-    ''' <summary>Types a path into a file dialog's file name box and confirms it.</summary>
-    Public Sub FillFileDialog(ByVal f As Form, ByVal path As String)
+    ''' <summary>Types a path into a file dialog's file name box and confirms it, or cancels.</summary>
+    Public Sub FillFileDialog(ByVal f As Form, ByVal path As String, Optional ByVal cancel As Boolean = False)
         f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-        Click(CType(f.AcceptButton, Button))
+        Click(CType(If(cancel, f.CancelButton, f.AcceptButton), Button))
     End Sub
 
     ''' <summary>Picks a base colour swatch of the colour dialog and presses OK.</summary>
