@@ -143,6 +143,7 @@ Public Class ctlTextOrImage
             On Error Resume Next
             If mmfontfamilies.Name.ToLower = zFontName.ToLower Then ComboBoxFont.Text = mmfontfamilies.Name
         Next
+        FontsCol.Dispose()
 
         ' Falls back to the first installed family when the stored name matched none or was never
         ' set.

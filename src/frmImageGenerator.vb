@@ -62,11 +62,13 @@ Public Class frmImageGenerator
         Graph = Graphics.FromImage(FullBox)
         PaintBrush = New SolidBrush(mdlBoxSettings.TopBackCol)
         Graph.FillRectangle(PaintBrush, 0, 0, FullBox.Width, FullBox.Height \ 2)
+        PaintBrush.Dispose()
         PaintBrush = New SolidBrush(mdlBoxSettings.BottomBackCol)
         ' Height \ 2 drops the odd row. Example: a height of 1203 fills 0–600 on top and starts
         ' the bottom at 601; the extra 5 carries it past row 1202, which would otherwise stay
         ' transparent.
         Graph.FillRectangle(PaintBrush, 0, FullBox.Height \ 2, FullBox.Width, (FullBox.Height \ 2) + 5)
+        PaintBrush.Dispose()
         ' Example: TopSize 20 and BottomSize 15 on a height of 1200 give MiddleHeight 780 and
         ' TopHeight 240. The bottom band is the 180 left over.
         MiddleHeight = CInt(((100 - mdlBoxSettings.TopSize - mdlBoxSettings.BottomSize) / 100) * FullBox.Height)
@@ -448,6 +450,7 @@ Public Class frmImageGenerator
             ' to 255.
             PaintBrush = New SolidBrush(Color.FromArgb(CInt(mySideDarkness), 0, 0, 0))
             Graph.FillRectangle(PaintBrush, 0, 0, BlankLeftSide.Width, BlankLeftSide.Height)
+            PaintBrush.Dispose()
             Graph.Dispose()
 
             ' The side shrinks toward its outer left edge and the front toward its right edge.
@@ -476,6 +479,7 @@ Public Class frmImageGenerator
             Graph = Graphics.FromImage(FinalImage)
             PaintBrush = New SolidBrush(mdlBoxSettings.BackgroundColor)
             Graph.FillRectangle(PaintBrush, 0, 0, FinalImage.Width, FinalImage.Height)
+            PaintBrush.Dispose()
             ScreenshotRec = New Rectangle(0, 0, FullBox.Width, FullBox.Height)
             DrawRec = New Rectangle(0, 0, FinalImage.Width, FinalImage.Height)
 
@@ -493,6 +497,7 @@ Public Class frmImageGenerator
             Graph.SmoothingMode = SmoothingMode.HighQuality
             PaintBrush = New SolidBrush(Color.FromArgb(CInt(mySideDarkness), 0, 0, 0))
             Graph.FillRectangle(PaintBrush, 0, 0, BlankRightSide.Width, BlankRightSide.Height)
+            PaintBrush.Dispose()
             Graph.Dispose()
 
             SideImage = ShrinkToRight(BlankRightSide, 3)
@@ -514,6 +519,7 @@ Public Class frmImageGenerator
             Graph = Graphics.FromImage(FinalImage)
             PaintBrush = New SolidBrush(mdlBoxSettings.BackgroundColor)
             Graph.FillRectangle(PaintBrush, 0, 0, FinalImage.Width, FinalImage.Height)
+            PaintBrush.Dispose()
             ScreenshotRec = New Rectangle(0, 0, FullBox.Width, FullBox.Height)
             DrawRec = New Rectangle(0, 0, FinalImage.Width, FinalImage.Height)
 
@@ -560,6 +566,7 @@ Public Class frmImageGenerator
         Graph = Graphics.FromImage(RotatedImage)
 
         Graph.DrawImage(TempLandscape, DrawRec, CanvasRec, GraphicsUnit.Pixel)
+        Graph.Dispose()
 
         Dim ShrinkHeight As Integer = CType((RotatedImage.Height) - RotatedImage.Width / 4.5, Integer)
         Dim ShrinkWidth As Integer = CType((RotatedImage.Width) / 4.5, Integer)
@@ -619,9 +626,9 @@ Public Class frmImageGenerator
         Height = xImage.Height
         ' Cuts the image into vertical strips Angle pixels wide and redraws each lower by one more
         ' pixel and two pixels shorter. Example: width 960 at Angle 8 gives 120 strips, so the
-        ' right end is 238 pixels shorter. xImage.Height must exceed 2 × (strips − 1), or the
-        ' shrinking Height goes negative and GetPixel throws.
-        While Position <= xImage.Width - Angle
+        ' right end is 238 pixels shorter. Once Height is used up the strips stop, so an image with
+        ' more strips than half its height narrows to a point and the rest stays clear.
+        While Position <= xImage.Width - Angle And Height > 0
 
             UpdateProgress()
 
@@ -649,9 +656,9 @@ Public Class frmImageGenerator
             Height -= 2
         End While
 
-        ' The loop only ends once Position has passed Width − Angle, so this always runs. It
-        ' redraws one strip flush with the right edge to cover any remainder. Example: width 965
-        ' ends the loop at 960, and this strip covers 957–964.
+        ' Unless Height was used up, the loop ends once Position has passed Width − Angle and this
+        ' runs. It redraws one strip flush with the right edge to cover any remainder. Example:
+        ' width 965 ends the loop at 960, and this strip covers 957–964.
         If Position > xImage.Width - Angle Then
             Position = xImage.Width - Angle
             R1 = New Rectangle(Position, 0, Angle, xImage.Height)
@@ -671,9 +678,11 @@ Public Class frmImageGenerator
         ' The top and bottom lines use the averaged edge colours and run along the slanted edges,
         ' covering the one-pixel steps left by the strips.
         Graph.DrawLine(myPen, 0, -1, xImage.Width, Position2 - 1)
+        myPen.Dispose()
 
         myPen = New Pen(Color2)
         Graph.DrawLine(myPen, 0, xImage.Height, xImage.Width, Position2 + Height)
+        myPen.Dispose()
         Graph.Dispose()
 
         Return NewImage
@@ -718,7 +727,7 @@ Public Class frmImageGenerator
         ' Mirror of ShrinkToRight. It starts at the right edge, which keeps full height, and each
         ' strip toward the left is one pixel lower and two pixels shorter. The same height and
         ' width limits apply.
-        While Position >= 0
+        While Position >= 0 And Height > 0
 
             UpdateProgress()
 
@@ -744,8 +753,8 @@ Public Class frmImageGenerator
             Height = Height - 2
         End While
 
-        ' Always true after the loop. It redraws the leftmost strip at x = 0 so a width that is
-        ' not a multiple of Angle leaves no gap.
+        ' True after the loop unless Height was used up. It redraws the leftmost strip at x = 0 so
+        ' a width that is not a multiple of Angle leaves no gap.
         If Position < 0 Then
             Position = 0
             R1 = New Rectangle(Position, 0, Angle, xImage.Height)
@@ -761,9 +770,11 @@ Public Class frmImageGenerator
 
         myPen = New Pen(Color1)
         Graph.DrawLine(myPen, 0, Position2 - 1, xImage.Width, -1)
+        myPen.Dispose()
 
         myPen = New Pen(Color2)
         Graph.DrawLine(myPen, 0, Position2 + Height, xImage.Width, xImage.Height)
+        myPen.Dispose()
 
         Graph.Dispose()
 

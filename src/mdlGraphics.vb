@@ -47,8 +47,9 @@ Module mdlGraphics
         ' Each pass copies a strip Angle pixels wide, one row lower and two rows shorter than the
         ' one before, so the panel narrows evenly toward the right edge. Angle must be at least 1,
         ' or x never advances. It must also be no larger than the width, so that at least one
-        ' strip is counted for the averages below.
-        Do Until x > xImage.Width - Angle
+        ' strip is counted for the averages below. Once no height is left the strips stop, so an
+        ' image with more strips than half its height narrows to a point and the rest stays clear.
+        Do Until x > xImage.Width - Angle Or DestHeight < 1
 
             SourceRect = New Rectangle(x, 0, 0 + Angle, xImage.Height)
             DestRect = New Rectangle(x, elty, 0 + Angle, DestHeight)
@@ -76,10 +77,10 @@ Module mdlGraphics
             elty = elty + 1
             DestHeight = DestHeight - 2
         Loop
-        ' The loop only ends once x is past the last full strip, so this always runs. It redraws a
-        ' strip flush with the right edge to cover columns left over when the width is not a
-        ' multiple of Angle. With width 105 and Angle 10, strips start at 0 through 90, and this
-        ' one covers 95 to 104.
+        ' Unless the strips ran out of height, the loop ends once x is past the last full strip and
+        ' this runs. It redraws a strip flush with the right edge to cover columns left over when
+        ' the width is not a multiple of Angle. With width 105 and Angle 10, strips start at 0
+        ' through 90, and this one covers 95 to 104.
         If x > (xImage.Width - Angle) Then
             x = (xImage.Width - Angle)
             SourceRect = New Rectangle(x, 0, Angle, xImage.Height)
@@ -99,9 +100,11 @@ Module mdlGraphics
         ' Runs from just above the top-left corner down to the top of the last strip, continuing
         ' the upper frame colour along the slant.
         g.DrawLine(p, 0, -1, xImage.Width, elty - 1)
+        p.Dispose()
         'draw fortsetzung of lower frame color
         p = New Pen(akt)
         g.DrawLine(p, 0, 0 + xImage.Height, xImage.Width, elty + DestHeight)
+        p.Dispose()
         g.Dispose()
 
         ShrinkToRight = OutImage
@@ -148,7 +151,7 @@ Module mdlGraphics
         ' narrows toward the left edge.
         x = xImage.Width - Angle
         DestHeight = xImage.Height
-        Do Until x < 0
+        Do Until x < 0 Or DestHeight < 1
 
             SourceRect = New Rectangle(x, 0, Angle, xImage.Height)
             DestRect = New Rectangle(x, elty, Angle, DestHeight)
@@ -172,8 +175,8 @@ Module mdlGraphics
             elty = elty + 1
             DestHeight = DestHeight - 2
         Loop
-        ' Always true once the loop ends. The last strip is drawn at column 0 to cover columns
-        ' left over when the width is not a multiple of Angle.
+        ' True once the loop ends, unless the strips ran out of height. The last strip is drawn at
+        ' column 0 to cover columns left over when the width is not a multiple of Angle.
         If x < 0 Then
             x = 0
             SourceRect = New Rectangle(x, 0, Angle, xImage.Height)
@@ -189,9 +192,11 @@ Module mdlGraphics
         'draw fortsetzung of upper frame color
         p = New Pen(azu)
         g.DrawLine(p, 0, elty - 1, xImage.Width, -1)
+        p.Dispose()
         'draw fortsetzung of lower frame color
         p = New Pen(akt)
         g.DrawLine(p, 0, elty + DestHeight, xImage.Width, xImage.Height)
+        p.Dispose()
         g.Dispose()
 
         ShrinkToLeft = OutImage
@@ -342,6 +347,7 @@ Module mdlGraphics
                 ' MyTrim measures a blank line as a single space so it still adds a line of
                 ' height.
                 size = xGr.MeasureString(MyTrim(alltext(i)), myFont)
+                myFont.Dispose()
                 If size.Width > xWidth Then
                     ' Widths and heights are kept as whole pixels; the Single measurement is
                     ' rounded on assignment.
@@ -388,6 +394,7 @@ Module mdlGraphics
                 xPos = xWidth - size.Width
             End If
             gr.DrawString(alltext(i).Trim, myFont, br, xPos, yPos)
+            myFont.Dispose()
             yPos = yPos + size.Height
         Next
 
@@ -404,6 +411,8 @@ Module mdlGraphics
             actZoom = maxHeight / xHeight
         End If
         Dim insideBitmap As New Bitmap(CInt(xWidth * actZoom), CInt(xHeight * actZoom), Imaging.PixelFormat.Format32bppArgb)
+        gr.Dispose()
+        br.Dispose()
         gr = Graphics.FromImage(insideBitmap)
         Dim mytempRect As System.Drawing.Rectangle
         Dim destRect As System.Drawing.Rectangle
@@ -545,64 +554,32 @@ noway:
         End If
 
         Dim top, bottom, left, right As Integer
-        Dim low, high As Integer
 
-        low = 0
-        high = OrigImage.Width
-        Dim mid As Integer
+        ' Each border is found by stepping in from its edge past the fully transparent columns or
+        ' rows, so content on the very edge or on both sides of a transparent gap is kept.
+        left = 0
         ' find left border
-        Do Until high - low = 1
-            mid = low + ((high - low) / 2)
-            If IsVertTransparent(OrigImage, mid) Then
-                low = mid
-            Else
-                high = mid
-            End If
+        Do While left < OrigImage.Width AndAlso IsVertTransparent(OrigImage, left)
+            left = left + 1
         Loop
 
-        left = high
-
-        low = 0
-        high = OrigImage.Width
+        right = OrigImage.Width
         ' find right border
-        Do Until high - low = 1
-            mid = low + ((high - low) / 2)
-            If IsVertTransparent(OrigImage, mid) Then
-                high = mid
-            Else
-                low = mid
-            End If
+        Do While right > 0 AndAlso IsVertTransparent(OrigImage, right - 1)
+            right = right - 1
         Loop
 
-        right = high
-
-        low = 0
-        high = OrigImage.Height
+        top = 0
         ' find top border
-        Do Until high - low = 1
-            mid = low + ((high - low) / 2)
-            If IsHorizTransparent(OrigImage, mid) Then
-                low = mid
-            Else
-                high = mid
-            End If
+        Do While top < OrigImage.Height AndAlso IsHorizTransparent(OrigImage, top)
+            top = top + 1
         Loop
 
-        top = high
-
-        low = 0
-        high = OrigImage.Height
+        bottom = OrigImage.Height
         ' find bottom border
-        Do Until high - low = 1
-            mid = low + ((high - low) / 2)
-            If IsHorizTransparent(OrigImage, mid) Then
-                high = mid
-            Else
-                low = mid
-            End If
+        Do While bottom > 0 AndAlso IsHorizTransparent(OrigImage, bottom - 1)
+            bottom = bottom - 1
         Loop
-
-        bottom = high
 
         Dim SourceRect As Rectangle
         Dim DestRect As Rectangle
@@ -670,6 +647,11 @@ noway:
         ' and using the Bitmap as the Background image for the lable.
 
 
+        If ImgText.Trim = "" Then
+            ' As in TextToImage, blank text has nothing to measure and yields Nothing.
+            CreateBulletedList = Nothing
+            Exit Function
+        End If
         ' Split text into single lines
         Dim alltext() As String = Split(ImgText, vbCrLf)
         ' Possibly delete last line of the Splitarray
@@ -731,11 +713,12 @@ noway:
           ) Or it > 15)
             xWidth = 0
             xHeight = 0
-            ' Same fitting as TextToImage, except that lines are measured trimmed, every line is
-            ' left-aligned, and blank text is not turned into Nothing.
+            ' Same fitting as TextToImage, except that lines are measured trimmed and every line is
+            ' left-aligned.
             For i = 0 To UBound(alltext)
                 myFont = New Font(FontName, Fontsizelist(it), fontStlye)
                 size = xGr.MeasureString(alltext(i).Trim, myFont)
+                myFont.Dispose()
                 If size.Width > xWidth Then
                     xWidth = size.Width
                 End If
@@ -770,6 +753,7 @@ noway:
             size = xGr.MeasureString(alltext(i).Trim, myFont)
             xPos = 0
             gr.DrawString(alltext(i).Trim, myFont, br, xPos, yPos)
+            myFont.Dispose()
             yPos = yPos + size.Height
         Next
 
@@ -783,6 +767,8 @@ noway:
             actZoom = maxHeight / xHeight
         End If
         Dim insideBitmap As New Bitmap(CInt(xWidth * actZoom), CInt(xHeight * actZoom), Imaging.PixelFormat.Format32bppArgb)
+        gr.Dispose()
+        br.Dispose()
         gr = Graphics.FromImage(insideBitmap)
         Dim mytempRect As System.Drawing.Rectangle
         Dim destRect As System.Drawing.Rectangle
@@ -882,6 +868,7 @@ noway:
         Dim br As Brush = New SolidBrush(Color.FromArgb(120, 150, 150, 150))
         gr.DrawString("Trial", myFont, br, xPos, yPos)
 
+        gr.Dispose()
         gr = Graphics.FromImage(xImage)
         Dim mytempRect As System.Drawing.Rectangle
 

@@ -59,7 +59,8 @@ Public Class EditTests
     Public Sub FullEdit_OkStoresThePickedColourAndPictureAndBuildsTheChosenSize()
         Dim folder = NewFolder()
         Dim picture = IO.Path.Combine(folder, "shot.png")
-        Using shot As New Bitmap(64, 48)
+        ' Wider than three times its height, so the warp runs out of height before it runs out of strips.
+        Using shot As New Bitmap(320, 48)
             Graphics.FromImage(shot).Clear(Color.Lime)
             shot.Save(picture, Imaging.ImageFormat.Png)
         End Using
@@ -83,7 +84,7 @@ Public Class EditTests
                   main.ToolStripEditBox.PerformClick()
                   Assert.False(full.Cancelled)
                   Assert.Equal(Color.Red.ToArgb(), mdlBoxSettings.TopBackCol.ToArgb())
-                  Assert.Equal(New Size(64, 48), mdlBoxSettings.ScreenShot.Size)
+                  Assert.Equal(New Size(320, 48), mdlBoxSettings.ScreenShot.Size)
                   Assert.Equal(Color.Lime.ToArgb(), mdlBoxSettings.ScreenShot.GetPixel(10, 10).ToArgb())
                   Dim box = CType(main.PictureBox1.Image, Bitmap)
                   Assert.Equal(New Size(240, 320), box.Size)
