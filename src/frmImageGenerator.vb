@@ -725,8 +725,8 @@ Public Class frmImageGenerator
         Height = xImage.Height
 
         ' Mirror of ShrinkToRight. It starts at the right edge, which keeps full height, and each
-        ' strip toward the left is one pixel lower and two pixels shorter. The same height and
-        ' width limits apply.
+        ' strip toward the left is one pixel lower and two pixels shorter. It stops in the same way
+        ' once Height is used up, and needs the same width.
         While Position >= 0 And Height > 0
 
             UpdateProgress()
