@@ -38,24 +38,24 @@ Public Class frmImageGenerator
         Dim XPosToRight As Integer
         Dim YPosToBottom As Integer
 
-        myThickness = AdjustValueToMinMax(mdlBoxSettings.Thickness, 1, 10, 5, 25)
-        mySideDarkness = AdjustValueToMinMax(mdlBoxSettings.SideDarkness, 0, 10, 0, 90)
+        myThickness = AdjustValueToMinMax(mdlBoxSettings.Thickness, 1, 10, BoxThicknessMin, BoxThicknessMax)
+        mySideDarkness = AdjustValueToMinMax(mdlBoxSettings.SideDarkness, 0, 10, SideDarknessMin, SideDarknessMax)
         ' Everything is built at three times the final size and reduced 3:1 at the end.
         ' myThickness is a percentage of that width. Example: FinalImgWidth 400 and myThickness 20
         ' give SideWidth 240 and FrontWidth 960.
-        SideWidth = CInt(mdlBoxSettings.FinalImgWidth * 3 * (myThickness / 100))
-        FrontWidth = mdlBoxSettings.FinalImgWidth * 3 - SideWidth
-        Height = mdlBoxSettings.FinalImgHeight * 3
+        SideWidth = CInt(mdlBoxSettings.FinalImgWidth * PreCreateUpscale * (myThickness / 100))
+        FrontWidth = mdlBoxSettings.FinalImgWidth * PreCreateUpscale - SideWidth
+        Height = mdlBoxSettings.FinalImgHeight * PreCreateUpscale
 
         ' Update the progress bar
-        ProgressBar1.Maximum = (FrontWidth / 8) + (SideWidth / 3)
+        ProgressBar1.Maximum = (FrontWidth / FrontShrinkStep) + (SideWidth / SideShrinkStep)
 
         ' Maximum counts one progress step per warped strip: FrontWidth/8 for the front and
         ' SideWidth/3 for one side, plus Width/6 for the screenshot. Example: 960/8 + 240/3 = 200.
         ' UpdateProgress caps the value, so rounding in these counts is harmless.
         If Not (mdlBoxSettings.ScreenShot Is Nothing) Then
             SmallScreenshot = ResizeImage(mdlBoxSettings.ScreenShot, FrontWidth, Height)
-            ProgressBar1.Maximum = ProgressBar1.Maximum + (SmallScreenshot.Width / 6)
+            ProgressBar1.Maximum = ProgressBar1.Maximum + (SmallScreenshot.Width / ScreenshotShrinkStep)
         End If
 
         FullBox = New Bitmap(CInt(FrontWidth + (2 * SideWidth)), Height, PixelFormat.Format32bppArgb)
@@ -189,8 +189,8 @@ Public Class frmImageGenerator
                                 mdlBoxSettings.MiddleImageIsUnderline, _
                                 mdlBoxSettings.MiddleImageFontCol, _
                                 mdlBoxSettings.MiddleImageAlign, _
-                                mdlBoxSettings.FinalImgWidth * 3, _
-                                mdlBoxSettings.FinalImgHeight * 3)
+                                mdlBoxSettings.FinalImgWidth * PreCreateUpscale, _
+                                mdlBoxSettings.FinalImgHeight * PreCreateUpscale)
         Else
             SkewedimagePic = mdlBoxSettings.MiddleImage
         End If
@@ -254,8 +254,8 @@ Public Class frmImageGenerator
                                 mdlBoxSettings.FrontTitleIsUnderline, _
                                 mdlBoxSettings.TopFontCol, _
                                 mdlBoxSettings.FrontLogoAlign, _
-                                mdlBoxSettings.FinalImgWidth * 3, _
-                                mdlBoxSettings.FinalImgHeight * 3)
+                                mdlBoxSettings.FinalImgWidth * PreCreateUpscale, _
+                                mdlBoxSettings.FinalImgHeight * PreCreateUpscale)
         Else
             SkewedimagePic = mdlBoxSettings.FrontTitleLogo
         End If
@@ -315,8 +315,8 @@ Public Class frmImageGenerator
                                 mdlBoxSettings.BottomTitleIsUnderline, _
                                 mdlBoxSettings.BottomFontCol, _
                                 mdlBoxSettings.BottomLogoAlign, _
-                                mdlBoxSettings.FinalImgWidth * 3, _
-                                mdlBoxSettings.FinalImgHeight * 3)
+                                mdlBoxSettings.FinalImgWidth * PreCreateUpscale, _
+                                mdlBoxSettings.FinalImgHeight * PreCreateUpscale)
         Else
             SkewedimagePic = mdlBoxSettings.BottomTitleLogo
         End If
@@ -376,8 +376,8 @@ Public Class frmImageGenerator
                                 mdlBoxSettings.SideTitleIsUnderline, _
                                 mdlBoxSettings.SideFontCol, _
                                 mdlBoxSettings.SideLogoAlign, _
-                                mdlBoxSettings.FinalImgWidth * 3, _
-                                mdlBoxSettings.FinalImgHeight * 3)
+                                mdlBoxSettings.FinalImgWidth * PreCreateUpscale, _
+                                mdlBoxSettings.FinalImgHeight * PreCreateUpscale)
         Else
             TempBitmap = mdlBoxSettings.SideTitleLogo
         End If
@@ -454,10 +454,10 @@ Public Class frmImageGenerator
             Graph.Dispose()
 
             ' The side shrinks toward its outer left edge and the front toward its right edge.
-            ' Both keep full height along the shared corner. Angles 3 and 8 must match the
-            ' progress estimate above.
-            SideImage = ShrinkToLeft(BlankLeftSide, 3)
-            TempBitmap = ShrinkToRight(BlankFront, 8)
+            ' Both keep full height along the shared corner. The steps are the ones the progress
+            ' estimate above counts.
+            SideImage = ShrinkToLeft(BlankLeftSide, SideShrinkStep)
+            TempBitmap = ShrinkToRight(BlankFront, FrontShrinkStep)
             ' SideWidth + FrontWidth = FinalImgWidth × 3, so the last draw below is an exact 3:1
             ' reduction on both axes. The right side is not used in this layout.
             FullBox = New Bitmap(SideImage.Width + TempBitmap.Width, TempBitmap.Height)
@@ -500,8 +500,8 @@ Public Class frmImageGenerator
             PaintBrush.Dispose()
             Graph.Dispose()
 
-            SideImage = ShrinkToRight(BlankRightSide, 3)
-            TempBitmap = ShrinkToLeft(BlankFront, 8)
+            SideImage = ShrinkToRight(BlankRightSide, SideShrinkStep)
+            TempBitmap = ShrinkToLeft(BlankFront, FrontShrinkStep)
             FullBox = New Bitmap(TempBitmap.Width + SideImage.Width, TempBitmap.Height)
             Graph = Graphics.FromImage(FullBox)
             Graph.DrawImage(SideImage, TempBitmap.Width, 0)
@@ -557,7 +557,7 @@ Public Class frmImageGenerator
         Dim Graph As Graphics
         Dim RotatedImage As Bitmap
 
-        TempLandscape = ShrinkToLeft(SmallScreenshot, 6)
+        TempLandscape = ShrinkToLeft(SmallScreenshot, ScreenshotShrinkStep)
 
         ' Squeezes the warped screenshot to 75% of its width.
         RotatedImage = New Bitmap(CInt(0.75 * TempLandscape.Width), TempLandscape.Height, PixelFormat.Format32bppArgb)

@@ -141,7 +141,7 @@ Module mdlBoxSettings
         BottomLogoVertAlign = "C"
         BottomLogoMargin = 5
 
-        ' Keep these defaults within BoxThicknessMin/Max and SideDarknessMin/Max in mdlGlobals.
+        ' Full Edit's scales, 1 to 10 and 0 to 10; mdlGlobals gives the ranges they map onto.
         Thickness = 6
         SideDarkness = 5
 

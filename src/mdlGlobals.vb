@@ -25,14 +25,14 @@ Module mdlGlobals
     ''Box Thickness Range
     Public Const BoxThicknessMin As Integer = 5
     ''' <summary>
-    ''' The default Thickness of 6 in SetDefaults lies within this 5 to 25 range.
+    ''' Thickness, 1 to 10, is mapped onto this range, a percentage of the box's width.
     ''' </summary>
     Public Const BoxThicknessMax As Integer = 25
 
     ''Side Darkness Range
     Public Const SideDarknessMin As Integer = 0
     ''' <summary>
-    ''' The default SideDarkness of 5 lies within this 0 to 90 range.
+    ''' SideDarkness, 0 to 10, is mapped onto this range, the alpha of the sides' shading.
     ''' </summary>
     Public Const SideDarknessMax As Integer = 90
 
