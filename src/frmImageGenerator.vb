@@ -15,7 +15,7 @@ Public Class frmImageGenerator
     Sub GenerateBlanks()
         Dim myThickness As Double
         Dim mySideDarkness As Double
-        Dim ScreenshotRec As Rectangle
+        Dim SourceRec As Rectangle
         Dim DrawRec As Rectangle
         Dim SideWidth As Integer
         Dim FrontWidth As Integer
@@ -78,7 +78,7 @@ Public Class frmImageGenerator
             Dim TempImage As Bitmap
 
             TempImage = New Bitmap(FullBox.Width, MiddleHeight, PixelFormat.Format32bppArgb)
-            ScreenshotRec = New Rectangle(0, 0, mdlBoxSettings.BackgroundPic.Width, mdlBoxSettings.BackgroundPic.Height)
+            SourceRec = New Rectangle(0, 0, mdlBoxSettings.BackgroundPic.Width, mdlBoxSettings.BackgroundPic.Height)
             DrawRec = New Rectangle(0, 0, TempImage.Width, TempImage.Height)
 
             ' Graph is moved to TempImage, so the FullBox Graphics is released first.
@@ -86,7 +86,7 @@ Public Class frmImageGenerator
             Graph = Graphics.FromImage(TempImage)
             Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
             Graph.SmoothingMode = SmoothingMode.HighQuality
-            Graph.DrawImage(mdlBoxSettings.BackgroundPic, DrawRec, ScreenshotRec, GraphicsUnit.Pixel)
+            Graph.DrawImage(mdlBoxSettings.BackgroundPic, DrawRec, SourceRec, GraphicsUnit.Pixel)
 
             If mdlBoxSettings.ColorMaskBackground = True Then
                 TempImage = ApplyColorMask(TempImage, mdlBoxSettings.MiddleMaskColor)
@@ -103,33 +103,33 @@ Public Class frmImageGenerator
         ' Both sides and the front are cut from one canvas, so the background bands run on across
         ' the box edges.
         BlankLeftSide = New Bitmap(SideWidth, FullBox.Height, PixelFormat.Format32bppArgb)
-        ScreenshotRec = New Rectangle(0, 0, SideWidth, FullBox.Height)
+        SourceRec = New Rectangle(0, 0, SideWidth, FullBox.Height)
         DrawRec = New Rectangle(0, 0, SideWidth, FullBox.Height)
         Graph = Graphics.FromImage(BlankLeftSide)
 
         Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
         Graph.SmoothingMode = SmoothingMode.HighQuality
-        Graph.DrawImage(FullBox, DrawRec, ScreenshotRec, GraphicsUnit.Pixel)
+        Graph.DrawImage(FullBox, DrawRec, SourceRec, GraphicsUnit.Pixel)
         Graph.Dispose()
 
         BlankFront = New Bitmap(FrontWidth, FullBox.Height, PixelFormat.Format32bppArgb)
-        ScreenshotRec = New Rectangle(SideWidth, 0, FrontWidth, FullBox.Height)
+        SourceRec = New Rectangle(SideWidth, 0, FrontWidth, FullBox.Height)
         DrawRec = New Rectangle(0, 0, FrontWidth, FullBox.Height)
         Graph = Graphics.FromImage(BlankFront)
 
         Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
         Graph.SmoothingMode = SmoothingMode.HighQuality
-        Graph.DrawImage(FullBox, DrawRec, ScreenshotRec, GraphicsUnit.Pixel)
+        Graph.DrawImage(FullBox, DrawRec, SourceRec, GraphicsUnit.Pixel)
         Graph.Dispose()
 
         BlankRightSide = New Bitmap(SideWidth, FullBox.Height, PixelFormat.Format32bppArgb)
-        ScreenshotRec = New Rectangle(FullBox.Width - SideWidth, 0, SideWidth, FullBox.Height)
+        SourceRec = New Rectangle(FullBox.Width - SideWidth, 0, SideWidth, FullBox.Height)
         DrawRec = New Rectangle(0, 0, SideWidth, FullBox.Height)
         Graph = Graphics.FromImage(BlankRightSide)
 
         Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
         Graph.SmoothingMode = SmoothingMode.HighQuality
-        Graph.DrawImage(FullBox, DrawRec, ScreenshotRec, GraphicsUnit.Pixel)
+        Graph.DrawImage(FullBox, DrawRec, SourceRec, GraphicsUnit.Pixel)
         Graph.Dispose()
         FullBox.Dispose()
 
@@ -164,13 +164,13 @@ Public Class frmImageGenerator
             Xpos = CInt((BlankFront.Width - DrawWidth) / 2)
             Ypos = CInt(TopHeight + ((MiddleHeight - DrawHeight) / 2))
 
-            ScreenshotRec = New Rectangle(0, 0, SkewedimagePic.Width, SkewedimagePic.Height)
+            SourceRec = New Rectangle(0, 0, SkewedimagePic.Width, SkewedimagePic.Height)
             DrawRec = New Rectangle(Xpos, Ypos, DrawWidth, DrawHeight)
             Graph = Graphics.FromImage(BlankFront)
 
             Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
             Graph.SmoothingMode = SmoothingMode.HighQuality
-            Graph.DrawImage(SkewedimagePic, DrawRec, ScreenshotRec, GraphicsUnit.Pixel)
+            Graph.DrawImage(SkewedimagePic, DrawRec, SourceRec, GraphicsUnit.Pixel)
             Graph.Dispose()
 
             ' Only the result of ApplyColorMask is disposed. Unmasked, SkewedScreenshot itself was
@@ -228,14 +228,14 @@ Public Class frmImageGenerator
                 YPosToBottom = CInt(TopHeight + MiddleHeight - (mdlBoxSettings.MiddleImageMargin / 100 * MiddleHeight) - DrawHeight)
             End If
 
-            ScreenshotRec = New Rectangle(0, 0, SkewedimagePic.Width, SkewedimagePic.Height)
+            SourceRec = New Rectangle(0, 0, SkewedimagePic.Width, SkewedimagePic.Height)
             DrawRec = New Rectangle(XPosToRight, YPosToBottom, DrawWidth, DrawHeight)
 
             Graph = Graphics.FromImage(BlankFront)
 
             Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
             Graph.SmoothingMode = SmoothingMode.HighQuality
-            Graph.DrawImage(SkewedimagePic, DrawRec, ScreenshotRec, GraphicsUnit.Pixel)
+            Graph.DrawImage(SkewedimagePic, DrawRec, SourceRec, GraphicsUnit.Pixel)
             Graph.Dispose()
 
             ' Only a bitmap made by TextToImage is disposed. MiddleImage belongs to the settings
@@ -292,13 +292,13 @@ Public Class frmImageGenerator
                 YPosToBottom = CInt(TopHeight - (mdlBoxSettings.FrontLogoMargin / 100 * TopHeight) - DrawHeight)
             End If
 
-            ScreenshotRec = New Rectangle(0, 0, SkewedimagePic.Width, SkewedimagePic.Height)
+            SourceRec = New Rectangle(0, 0, SkewedimagePic.Width, SkewedimagePic.Height)
             DrawRec = New Rectangle(XPosToRight, YPosToBottom, DrawWidth, DrawHeight)
 
             Graph = Graphics.FromImage(BlankFront)
             Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
             Graph.SmoothingMode = SmoothingMode.HighQuality
-            Graph.DrawImage(SkewedimagePic, DrawRec, ScreenshotRec, GraphicsUnit.Pixel)
+            Graph.DrawImage(SkewedimagePic, DrawRec, SourceRec, GraphicsUnit.Pixel)
             Graph.Dispose()
 
             If mdlBoxSettings.FrontTitleIsText = True Then
@@ -353,13 +353,13 @@ Public Class frmImageGenerator
                 YPosToBottom = CInt(BlankFront.Height - mdlBoxSettings.BottomLogoMargin / 100 * (BlankFront.Height - MiddleHeight - TopHeight) - DrawHeight)
             End If
 
-            ScreenshotRec = New Rectangle(0, 0, SkewedimagePic.Width, SkewedimagePic.Height)
+            SourceRec = New Rectangle(0, 0, SkewedimagePic.Width, SkewedimagePic.Height)
             DrawRec = New Rectangle(XPosToRight, YPosToBottom, DrawWidth, DrawHeight)
 
             Graph = Graphics.FromImage(BlankFront)
             Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
             Graph.SmoothingMode = SmoothingMode.HighQuality
-            Graph.DrawImage(SkewedimagePic, DrawRec, ScreenshotRec, GraphicsUnit.Pixel)
+            Graph.DrawImage(SkewedimagePic, DrawRec, SourceRec, GraphicsUnit.Pixel)
             Graph.Dispose()
 
             If mdlBoxSettings.BottomTitleIsText = True Then
@@ -418,20 +418,20 @@ Public Class frmImageGenerator
                 Ypos = CInt(TopHeight + MiddleHeight - (0.05 * MiddleHeight) - DrawHeight)
             End If
 
-            ScreenshotRec = New Rectangle(0, 0, SkewedimagePic.Width, SkewedimagePic.Height)
+            SourceRec = New Rectangle(0, 0, SkewedimagePic.Width, SkewedimagePic.Height)
             DrawRec = New Rectangle(Xpos, Ypos, DrawWidth, DrawHeight)
 
             Graph = Graphics.FromImage(BlankLeftSide)
             Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
             Graph.SmoothingMode = SmoothingMode.HighQuality
-            Graph.DrawImage(SkewedimagePic, DrawRec, ScreenshotRec, GraphicsUnit.Pixel)
+            Graph.DrawImage(SkewedimagePic, DrawRec, SourceRec, GraphicsUnit.Pixel)
             Graph.Dispose()
 
             ' The title goes on both sides because which side is shown is decided below.
             Graph = Graphics.FromImage(BlankRightSide)
             Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
             Graph.SmoothingMode = SmoothingMode.HighQuality
-            Graph.DrawImage(SkewedimagePic, DrawRec, ScreenshotRec, GraphicsUnit.Pixel)
+            Graph.DrawImage(SkewedimagePic, DrawRec, SourceRec, GraphicsUnit.Pixel)
             SkewedimagePic.Dispose()
             Graph.Dispose()
 
@@ -480,12 +480,12 @@ Public Class frmImageGenerator
             PaintBrush = New SolidBrush(mdlBoxSettings.BackgroundColor)
             Graph.FillRectangle(PaintBrush, 0, 0, FinalImage.Width, FinalImage.Height)
             PaintBrush.Dispose()
-            ScreenshotRec = New Rectangle(0, 0, FullBox.Width, FullBox.Height)
+            SourceRec = New Rectangle(0, 0, FullBox.Width, FullBox.Height)
             DrawRec = New Rectangle(0, 0, FinalImage.Width, FinalImage.Height)
 
             Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
             Graph.SmoothingMode = SmoothingMode.HighQuality
-            Graph.DrawImage(FullBox, DrawRec, ScreenshotRec, GraphicsUnit.Pixel)
+            Graph.DrawImage(FullBox, DrawRec, SourceRec, GraphicsUnit.Pixel)
             Graph.Dispose()
             FullBox.Dispose()
 
@@ -520,12 +520,12 @@ Public Class frmImageGenerator
             PaintBrush = New SolidBrush(mdlBoxSettings.BackgroundColor)
             Graph.FillRectangle(PaintBrush, 0, 0, FinalImage.Width, FinalImage.Height)
             PaintBrush.Dispose()
-            ScreenshotRec = New Rectangle(0, 0, FullBox.Width, FullBox.Height)
+            SourceRec = New Rectangle(0, 0, FullBox.Width, FullBox.Height)
             DrawRec = New Rectangle(0, 0, FinalImage.Width, FinalImage.Height)
 
             Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
             Graph.SmoothingMode = SmoothingMode.HighQuality
-            Graph.DrawImage(FullBox, DrawRec, ScreenshotRec, GraphicsUnit.Pixel)
+            Graph.DrawImage(FullBox, DrawRec, SourceRec, GraphicsUnit.Pixel)
             Graph.Dispose()
             FullBox.Dispose()
 
@@ -601,13 +601,13 @@ Public Class frmImageGenerator
         Dim AvgG2 As Long
         Dim AvgB2 As Long
         Dim AvgCount As Integer
-        Dim R1 As Rectangle
-        Dim R2 As Rectangle
+        Dim SourceRec As Rectangle
+        Dim DrawRec As Rectangle
         Dim Graph As Graphics
         Dim Height As Integer
         Dim myPen As Pen
         Dim Position As Integer
-        Dim Position2 As Integer
+        Dim StripTop As Integer
 
         NewImage = New Bitmap(xImage.Width, xImage.Height, PixelFormat.Format32bppArgb)
         Graph = Graphics.FromImage(NewImage)
@@ -621,7 +621,7 @@ Public Class frmImageGenerator
         AvgG2 = 0
         AvgB2 = 0
         AvgCount = 0
-        Position2 = 0
+        StripTop = 0
         Position = 0
         Height = xImage.Height
         ' Cuts the image into vertical strips Angle pixels wide and redraws each lower by one more
@@ -632,8 +632,8 @@ Public Class frmImageGenerator
 
             UpdateProgress()
 
-            R1 = New Rectangle(Position, 0, Angle + 0, xImage.Height)
-            R2 = New Rectangle(Position, Position2, Angle + 0, Height)
+            SourceRec = New Rectangle(Position, 0, Angle + 0, xImage.Height)
+            DrawRec = New Rectangle(Position, StripTop, Angle + 0, Height)
 
             Color1 = xImage.GetPixel(Position, 0)
             ' The first strip still has the full height, where y = Height would be one past the
@@ -648,11 +648,11 @@ Public Class frmImageGenerator
             AvgB2 = AvgB2 + Color2.B
             AvgCount = AvgCount + 1
 
-            Graph.DrawImage(xImage, R2, R1, GraphicsUnit.Pixel)
+            Graph.DrawImage(xImage, DrawRec, SourceRec, GraphicsUnit.Pixel)
 
             Position = Position + Angle
 
-            Position2 = Position2 + 1
+            StripTop = StripTop + 1
             Height -= 2
         End While
 
@@ -661,9 +661,9 @@ Public Class frmImageGenerator
         ' width 965 ends the loop at 960, and this strip covers 957–964.
         If Position > xImage.Width - Angle Then
             Position = xImage.Width - Angle
-            R1 = New Rectangle(Position, 0, Angle, xImage.Height)
-            R2 = New Rectangle(Position, Position2, Angle, Height)
-            Graph.DrawImage(xImage, R2, R1, GraphicsUnit.Pixel)
+            SourceRec = New Rectangle(Position, 0, Angle, xImage.Height)
+            DrawRec = New Rectangle(Position, StripTop, Angle, Height)
+            Graph.DrawImage(xImage, DrawRec, SourceRec, GraphicsUnit.Pixel)
         End If
 
         ' Needs xImage.Width >= Angle. Otherwise no strip is sampled, the 0/0 average is NaN and
@@ -677,11 +677,11 @@ Public Class frmImageGenerator
         myPen = New Pen(Color1)
         ' The top and bottom lines use the averaged edge colours and run along the slanted edges,
         ' covering the one-pixel steps left by the strips.
-        Graph.DrawLine(myPen, 0, -1, xImage.Width, Position2 - 1)
+        Graph.DrawLine(myPen, 0, -1, xImage.Width, StripTop - 1)
         myPen.Dispose()
 
         myPen = New Pen(Color2)
-        Graph.DrawLine(myPen, 0, xImage.Height, xImage.Width, Position2 + Height)
+        Graph.DrawLine(myPen, 0, xImage.Height, xImage.Width, StripTop + Height)
         myPen.Dispose()
         Graph.Dispose()
 
@@ -700,13 +700,13 @@ Public Class frmImageGenerator
         Dim AvgG2 As Long
         Dim AvgB2 As Long
         Dim AvgCount As Integer
-        Dim R1 As Rectangle
-        Dim R2 As Rectangle
+        Dim SourceRec As Rectangle
+        Dim DrawRec As Rectangle
         Dim Graph As Graphics
         Dim Height As Integer
         Dim myPen As Pen
         Dim Position As Integer
-        Dim Position2 As Integer
+        Dim StripTop As Integer
 
         NewImage = New Bitmap(xImage.Width, xImage.Height, PixelFormat.Format32bppArgb)
         Graph = Graphics.FromImage(NewImage)
@@ -720,7 +720,7 @@ Public Class frmImageGenerator
         AvgG2 = 0
         AvgB2 = 0
         AvgCount = 0
-        Position2 = 0
+        StripTop = 0
         Position = xImage.Width - Angle
         Height = xImage.Height
 
@@ -731,8 +731,8 @@ Public Class frmImageGenerator
 
             UpdateProgress()
 
-            R1 = New Rectangle(Position, 0, Angle, xImage.Height)
-            R2 = New Rectangle(Position, Position2, Angle, Height)
+            SourceRec = New Rectangle(Position, 0, Angle, xImage.Height)
+            DrawRec = New Rectangle(Position, StripTop, Angle, Height)
 
             Color1 = xImage.GetPixel(Position, 0)
             Color2 = xImage.GetPixel(Position, CInt(IIf(Height = xImage.Height, xImage.Height - 1, Height)))
@@ -745,11 +745,11 @@ Public Class frmImageGenerator
             AvgB2 = AvgB2 + Color2.B
             AvgCount = AvgCount + 1
 
-            Graph.DrawImage(xImage, R2, R1, GraphicsUnit.Pixel)
+            Graph.DrawImage(xImage, DrawRec, SourceRec, GraphicsUnit.Pixel)
 
             Position = Position - Angle
 
-            Position2 = Position2 + 1
+            StripTop = StripTop + 1
             Height = Height - 2
         End While
 
@@ -757,9 +757,9 @@ Public Class frmImageGenerator
         ' a width that is not a multiple of Angle leaves no gap.
         If Position < 0 Then
             Position = 0
-            R1 = New Rectangle(Position, 0, Angle, xImage.Height)
-            R2 = New Rectangle(Position, Position2, Angle, Height)
-            Graph.DrawImage(xImage, R2, R1, GraphicsUnit.Pixel)
+            SourceRec = New Rectangle(Position, 0, Angle, xImage.Height)
+            DrawRec = New Rectangle(Position, StripTop, Angle, Height)
+            Graph.DrawImage(xImage, DrawRec, SourceRec, GraphicsUnit.Pixel)
         End If
 
         Color1 = Color.FromArgb(CInt(AvgR1 / AvgCount), CInt(AvgG1 / AvgCount), CInt(AvgB1 / AvgCount))
@@ -769,11 +769,11 @@ Public Class frmImageGenerator
         Graph.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
 
         myPen = New Pen(Color1)
-        Graph.DrawLine(myPen, 0, Position2 - 1, xImage.Width, -1)
+        Graph.DrawLine(myPen, 0, StripTop - 1, xImage.Width, -1)
         myPen.Dispose()
 
         myPen = New Pen(Color2)
-        Graph.DrawLine(myPen, 0, Position2 + Height, xImage.Width, xImage.Height)
+        Graph.DrawLine(myPen, 0, StripTop + Height, xImage.Width, xImage.Height)
         myPen.Dispose()
 
         Graph.Dispose()

@@ -13,34 +13,34 @@ Module mdlGraphics
         g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
 
 
-        Dim akt As Color
+        Dim BottomColor As Color
         Dim SourceRect As Rectangle
 
-        'calling rectangle from the orig image
+        'rectangle read from the original image
         Dim DestRect As Rectangle
-        'calling rectangle to the edit called akt
+        'rectangle it is drawn to in OutImage
         Dim DestHeight As Integer
-        Dim azu As Color
-        Dim R As Long
-        Dim GSum As Long
-        Dim B As Long
-        Dim R2 As Long
-        Dim G2 As Long
-        Dim B2 As Long
-        Dim zu As Integer
+        Dim TopColor As Color
+        Dim TopR As Long
+        Dim TopG As Long
+        Dim TopB As Long
+        Dim BottomR As Long
+        Dim BottomG As Long
+        Dim BottomB As Long
+        Dim StripCount As Integer
         Dim x As Integer
 
         'Vars for calculating average startcolor and endcolor
-        R = 0
-        GSum = 0
-        B = 0
-        R2 = 0
-        G2 = 0
-        B2 = 0
-        zu = 0
+        TopR = 0
+        TopG = 0
+        TopB = 0
+        BottomR = 0
+        BottomG = 0
+        BottomB = 0
+        StripCount = 0
 
 
-        Dim elty As Integer = 0
+        Dim StripTop As Integer = 0
         'Define source and destination
         x = 0
         DestHeight = xImage.Height
@@ -52,29 +52,29 @@ Module mdlGraphics
         Do Until x > xImage.Width - Angle Or DestHeight < 1
 
             SourceRect = New Rectangle(x, 0, 0 + Angle, xImage.Height)
-            DestRect = New Rectangle(x, elty, 0 + Angle, DestHeight)
+            DestRect = New Rectangle(x, StripTop, 0 + Angle, DestHeight)
 
 
-            azu = xImage.GetPixel(x, 0)
+            TopColor = xImage.GetPixel(x, 0)
             ' The first strip is full height, so its bottom sample is clamped to the last row.
             ' Later strips sample source row DestHeight.
-            akt = xImage.GetPixel(x, IIf(DestHeight = xImage.Height, xImage.Height - 1, DestHeight))
+            BottomColor = xImage.GetPixel(x, IIf(DestHeight = xImage.Height, xImage.Height - 1, DestHeight))
 
 
-            R = R + azu.R
-            GSum = GSum + azu.G
-            B = B + azu.B
+            TopR = TopR + TopColor.R
+            TopG = TopG + TopColor.G
+            TopB = TopB + TopColor.B
 
-            R2 = R2 + akt.R
-            G2 = G2 + akt.G
-            B2 = B2 + akt.B
+            BottomR = BottomR + BottomColor.R
+            BottomG = BottomG + BottomColor.G
+            BottomB = BottomB + BottomColor.B
 
-            zu = zu + 1
+            StripCount = StripCount + 1
 
 
             g.DrawImage(xImage, DestRect, SourceRect, GraphicsUnit.Pixel)
             x = x + Angle
-            elty = elty + 1
+            StripTop = StripTop + 1
             DestHeight = DestHeight - 2
         Loop
         ' Unless the strips ran out of height, the loop ends once x is past the last full strip and
@@ -84,26 +84,26 @@ Module mdlGraphics
         If x > (xImage.Width - Angle) Then
             x = (xImage.Width - Angle)
             SourceRect = New Rectangle(x, 0, Angle, xImage.Height)
-            DestRect = New Rectangle(x, elty, Angle, DestHeight)
+            DestRect = New Rectangle(x, StripTop, Angle, DestHeight)
             g.DrawImage(xImage, DestRect, SourceRect, GraphicsUnit.Pixel)
         End If
 
         ' Averages of the top and bottom samples taken once per strip. They colour the lines drawn
         ' along the slanted upper and lower edges.
-        azu = Color.FromArgb(R / zu, GSum / zu, B / zu)
-        akt = Color.FromArgb(R2 / zu, G2 / zu, B2 / zu)
+        TopColor = Color.FromArgb(TopR / StripCount, TopG / StripCount, TopB / StripCount)
+        BottomColor = Color.FromArgb(BottomR / StripCount, BottomG / StripCount, BottomB / StripCount)
         Dim p As Pen
         g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
         g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
-        'draw fortsetzung of upper frame color
-        p = New Pen(azu)
+        'draw continuation of upper frame color
+        p = New Pen(TopColor)
         ' Runs from just above the top-left corner down to the top of the last strip, continuing
         ' the upper frame colour along the slant.
-        g.DrawLine(p, 0, -1, xImage.Width, elty - 1)
+        g.DrawLine(p, 0, -1, xImage.Width, StripTop - 1)
         p.Dispose()
-        'draw fortsetzung of lower frame color
-        p = New Pen(akt)
-        g.DrawLine(p, 0, 0 + xImage.Height, xImage.Width, elty + DestHeight)
+        'draw continuation of lower frame color
+        p = New Pen(BottomColor)
+        g.DrawLine(p, 0, 0 + xImage.Height, xImage.Width, StripTop + DestHeight)
         p.Dispose()
         g.Dispose()
 
@@ -119,33 +119,33 @@ Module mdlGraphics
         g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
 
 
-        Dim akt As Color
+        Dim BottomColor As Color
         Dim SourceRect As Rectangle
 
-        'calling rectangle from the orig image
+        'rectangle read from the original image
         Dim DestRect As Rectangle
-        'calling rectangle to the edit called akt
+        'rectangle it is drawn to in OutImage
         Dim DestHeight As Integer
-        Dim azu As Color
-        Dim R As Long
-        Dim GSum As Long
-        Dim B As Long
-        Dim R2 As Long
-        Dim G2 As Long
-        Dim B2 As Long
-        Dim zu As Integer
+        Dim TopColor As Color
+        Dim TopR As Long
+        Dim TopG As Long
+        Dim TopB As Long
+        Dim BottomR As Long
+        Dim BottomG As Long
+        Dim BottomB As Long
+        Dim StripCount As Integer
         Dim x As Integer
 
-        R = 0
-        GSum = 0
-        B = 0
-        R2 = 0
-        G2 = 0
-        B2 = 0
-        zu = 0
+        TopR = 0
+        TopG = 0
+        TopB = 0
+        BottomR = 0
+        BottomG = 0
+        BottomB = 0
+        StripCount = 0
 
 
-        Dim elty As Integer = 0
+        Dim StripTop As Integer = 0
 
         ' Mirror of ShrinkToRight: strips are taken from the right edge leftward, so the panel
         ' narrows toward the left edge.
@@ -154,25 +154,25 @@ Module mdlGraphics
         Do Until x < 0 Or DestHeight < 1
 
             SourceRect = New Rectangle(x, 0, Angle, xImage.Height)
-            DestRect = New Rectangle(x, elty, Angle, DestHeight)
-            azu = xImage.GetPixel(x, 0)
-            akt = xImage.GetPixel(x, IIf(DestHeight = xImage.Height, xImage.Height - 1, DestHeight))
+            DestRect = New Rectangle(x, StripTop, Angle, DestHeight)
+            TopColor = xImage.GetPixel(x, 0)
+            BottomColor = xImage.GetPixel(x, IIf(DestHeight = xImage.Height, xImage.Height - 1, DestHeight))
 
 
-            R = R + azu.R
-            GSum = GSum + azu.G
-            B = B + azu.B
+            TopR = TopR + TopColor.R
+            TopG = TopG + TopColor.G
+            TopB = TopB + TopColor.B
 
-            R2 = R2 + akt.R
-            G2 = G2 + akt.G
-            B2 = B2 + akt.B
+            BottomR = BottomR + BottomColor.R
+            BottomG = BottomG + BottomColor.G
+            BottomB = BottomB + BottomColor.B
 
-            zu = zu + 1
+            StripCount = StripCount + 1
 
 
             g.DrawImage(xImage, DestRect, SourceRect, GraphicsUnit.Pixel)
             x = x - Angle
-            elty = elty + 1
+            StripTop = StripTop + 1
             DestHeight = DestHeight - 2
         Loop
         ' True once the loop ends, unless the strips ran out of height. The last strip is drawn at
@@ -180,22 +180,22 @@ Module mdlGraphics
         If x < 0 Then
             x = 0
             SourceRect = New Rectangle(x, 0, Angle, xImage.Height)
-            DestRect = New Rectangle(x, elty, Angle, DestHeight)
+            DestRect = New Rectangle(x, StripTop, Angle, DestHeight)
             g.DrawImage(xImage, DestRect, SourceRect, GraphicsUnit.Pixel)
         End If
 
-        azu = Color.FromArgb(R / zu, GSum / zu, B / zu)
-        akt = Color.FromArgb(R2 / zu, G2 / zu, B2 / zu)
+        TopColor = Color.FromArgb(TopR / StripCount, TopG / StripCount, TopB / StripCount)
+        BottomColor = Color.FromArgb(BottomR / StripCount, BottomG / StripCount, BottomB / StripCount)
         Dim p As Pen
         g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
         g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
-        'draw fortsetzung of upper frame color
-        p = New Pen(azu)
-        g.DrawLine(p, 0, elty - 1, xImage.Width, -1)
+        'draw continuation of upper frame color
+        p = New Pen(TopColor)
+        g.DrawLine(p, 0, StripTop - 1, xImage.Width, -1)
         p.Dispose()
-        'draw fortsetzung of lower frame color
-        p = New Pen(akt)
-        g.DrawLine(p, 0, elty + DestHeight, xImage.Width, xImage.Height)
+        'draw continuation of lower frame color
+        p = New Pen(BottomColor)
+        g.DrawLine(p, 0, StripTop + DestHeight, xImage.Width, xImage.Height)
         p.Dispose()
         g.Dispose()
 
@@ -583,15 +583,14 @@ noway:
 
         Dim SourceRect As Rectangle
         Dim DestRect As Rectangle
-        ' Names as they stand: DestRect is the area read from the original and SourceRect is where
-        ' it lands in the new image. A fully transparent image leaves right below left, and the
-        ' Bitmap constructor rejects the negative width.
-        DestRect = New Rectangle(left, top, right - left, bottom - top)
-        SourceRect = New Rectangle(0, 0, right - left, bottom - top)
+        ' A fully transparent image leaves right below left, and the Bitmap constructor rejects
+        ' the negative width.
+        SourceRect = New Rectangle(left, top, right - left, bottom - top)
+        DestRect = New Rectangle(0, 0, right - left, bottom - top)
         Dim AutoImage As New Bitmap(right - left, bottom - top, Imaging.PixelFormat.Format32bppArgb)
         Dim g As Graphics
         g = Graphics.FromImage(AutoImage)
-        g.DrawImage(OrigImage, SourceRect, DestRect, GraphicsUnit.Pixel)
+        g.DrawImage(OrigImage, DestRect, SourceRect, GraphicsUnit.Pixel)
         g.Dispose()
 
         AutoCropImage = AutoImage
