@@ -106,7 +106,7 @@ Public Class frmBoxOptions
         FrontTitleIsBold = optTopTextOrImage.GetIsBold
         FrontTitleIsItalic = optTopTextOrImage.GetIsItalic
         FrontTitleIsUnderline = optTopTextOrImage.GetIsUnderline
-        FrontTitleIsText = IIf(optTopTextOrImage.GetImageType = "Text", True, False)
+        FrontTitleIsText = (optTopTextOrImage.GetImageType = "Text")
         FrontLogoAlign = StrLeft(optTopLogoHorizAlign.Text, 1).ToUpper
         FrontLogoVertAlign = StrLeft(optTopLogoVertAlign.Text, 1).ToUpper
         FrontLogoMargin = optTopLogoMargin.Value
@@ -122,7 +122,7 @@ Public Class frmBoxOptions
         MiddleImageIsBold = optMiddleTextOrImage.GetIsBold
         MiddleImageIsItalic = optMiddleTextOrImage.GetIsItalic
         MiddleImageIsUnderline = optMiddleTextOrImage.GetIsUnderline
-        MiddleImageIsText = IIf(optMiddleTextOrImage.GetImageType = "Text", True, False)
+        MiddleImageIsText = (optMiddleTextOrImage.GetImageType = "Text")
         MiddleImageAlign = StrLeft(optMiddleHorizAlign.Text, 1).ToUpper
         MiddleImageVertAlign = StrLeft(optMiddleVertAlign.Text, 1).ToUpper
         MiddleImageMargin = optMiddleMargin.Value
@@ -135,7 +135,7 @@ Public Class frmBoxOptions
         BottomTitleIsBold = optBottomTextOrImage.GetIsBold
         BottomTitleIsItalic = optBottomTextOrImage.GetIsItalic
         BottomTitleIsUnderline = optBottomTextOrImage.GetIsUnderline
-        BottomTitleIsText = IIf(optBottomTextOrImage.GetImageType = "Text", True, False)
+        BottomTitleIsText = (optBottomTextOrImage.GetImageType = "Text")
         BottomLogoAlign = StrLeft(optBottomHorizAlign.Text, 1).ToUpper
         BottomLogoVertAlign = StrLeft(optBottomVertAlign.Text, 1).ToUpper
         BottomLogoMargin = optBottomMargin.Value
@@ -148,7 +148,7 @@ Public Class frmBoxOptions
         SideTitleIsBold = optSideTextOrImage.GetIsBold
         SideTitleIsItalic = optSideTextOrImage.GetIsItalic
         SideTitleIsUnderline = optSideTextOrImage.GetIsUnderline
-        SideTitleIsText = IIf(optSideTextOrImage.GetImageType = "Text", True, False)
+        SideTitleIsText = (optSideTextOrImage.GetImageType = "Text")
         SideLogoAlign = StrLeft(optSideAlignment.Text, 1).ToUpper
         Me.Cancelled = False
 

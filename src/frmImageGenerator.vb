@@ -568,8 +568,6 @@ Public Class frmImageGenerator
         Graph.DrawImage(TempLandscape, DrawRec, CanvasRec, GraphicsUnit.Pixel)
         Graph.Dispose()
 
-        Dim ShrinkHeight As Integer = CType((RotatedImage.Height) - RotatedImage.Width / 4.5, Integer)
-        Dim ShrinkWidth As Integer = CType((RotatedImage.Width) / 4.5, Integer)
         ' The canvas is three times each size and the image is drawn offset by one full size,
         ' leaving room for the rotation about the canvas origin.
         SkewedScreenshot = New Bitmap(RotatedImage.Width * 3, RotatedImage.Height * 3, PixelFormat.Format32bppArgb)
@@ -632,8 +630,8 @@ Public Class frmImageGenerator
 
             UpdateProgress()
 
-            SourceRec = New Rectangle(Position, 0, Angle + 0, xImage.Height)
-            DrawRec = New Rectangle(Position, StripTop, Angle + 0, Height)
+            SourceRec = New Rectangle(Position, 0, Angle, xImage.Height)
+            DrawRec = New Rectangle(Position, StripTop, Angle, Height)
 
             Color1 = xImage.GetPixel(Position, 0)
             ' The first strip still has the full height, where y = Height would be one past the

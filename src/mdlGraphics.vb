@@ -51,8 +51,8 @@ Module mdlGraphics
         ' image with more strips than half its height narrows to a point and the rest stays clear.
         Do Until x > xImage.Width - Angle Or DestHeight < 1
 
-            SourceRect = New Rectangle(x, 0, 0 + Angle, xImage.Height)
-            DestRect = New Rectangle(x, StripTop, 0 + Angle, DestHeight)
+            SourceRect = New Rectangle(x, 0, Angle, xImage.Height)
+            DestRect = New Rectangle(x, StripTop, Angle, DestHeight)
 
 
             TopColor = xImage.GetPixel(x, 0)
@@ -103,7 +103,7 @@ Module mdlGraphics
         p.Dispose()
         'draw continuation of lower frame color
         p = New Pen(BottomColor)
-        g.DrawLine(p, 0, 0 + xImage.Height, xImage.Width, StripTop + DestHeight)
+        g.DrawLine(p, 0, xImage.Height, xImage.Width, StripTop + DestHeight)
         p.Dispose()
         g.Dispose()
 
@@ -338,8 +338,7 @@ Module mdlGraphics
         ' out. The size kept is the first that reaches a limit, not the last that stayed below it,
         ' and the zoom step further down scales it back. With maxWidth 200, if 22pt measures 198
         ' wide and 24pt 216, then 24pt is drawn at 216 and shrunk to 200.
-        Do Until xWidth >= maxWidth Or ((xHeight >= maxHeight / 1.0# _
-          ) Or it > 15)
+        Do Until xWidth >= maxWidth Or xHeight >= maxHeight Or it > 15
             xWidth = 0
             xHeight = 0
             For i = 0 To UBound(alltext)
@@ -448,7 +447,7 @@ Module mdlGraphics
     ''' Quality is the JPEG quality level, 0 to 100.
     ''' </summary>
     Public Sub SaveJpeg(ByRef xImage As Bitmap, ByVal FileName As String, ByVal Quality As Integer)
-        Dim jgpEncoder As System.Drawing.Imaging.ImageCodecInfo = GetEncoder(System.Drawing.Imaging.ImageFormat.Jpeg)
+        Dim jpgEncoder As System.Drawing.Imaging.ImageCodecInfo = GetEncoder(System.Drawing.Imaging.ImageFormat.Jpeg)
 
         ' Create an Encoder object based on the GUID
 
@@ -472,7 +471,7 @@ Module mdlGraphics
         ' only after a successful save, so callers must not use it afterwards.
         On Error GoTo noway
         myEncoderParameters.Param(0) = myEncoderParameter
-        xImage.Save(FileName, jgpEncoder, myEncoderParameters)
+        xImage.Save(FileName, jpgEncoder, myEncoderParameters)
         xImage.Dispose()
         Exit Sub
 noway:
@@ -665,22 +664,22 @@ noway:
         Dim TempImage As Bitmap
         Dim xGr As Graphics
         Dim myFont As Font
-        Dim fontStlye As FontStyle
+        Dim fntstl As FontStyle
         Dim it, i As Integer
 
         ' Set up Fontsizes
         TempImage = New Bitmap(1, 1, Imaging.PixelFormat.Format32bppArgb)
         xGr = Graphics.FromImage(TempImage)
 
-        fontStlye = FontStyle.Regular
+        fntstl = FontStyle.Regular
         If IsBold = True Then
-            fontStlye = fontStlye Or FontStyle.Bold
+            fntstl = fntstl Or FontStyle.Bold
         End If
         If IsItalic = True Then
-            fontStlye = fontStlye Or FontStyle.Italic
+            fntstl = fntstl Or FontStyle.Italic
         End If
         If isUnderline = True Then
-            fontStlye = fontStlye Or FontStyle.Underline
+            fntstl = fntstl Or FontStyle.Underline
         End If
         Fontsizelist(0) = 8
         Fontsizelist(1) = 9
@@ -708,14 +707,13 @@ noway:
         xWidth = 0
         xHeight = 0
         it = 0
-        Do Until xWidth >= maxWidth Or ((xHeight >= maxHeight / 1.0# _
-          ) Or it > 15)
+        Do Until xWidth >= maxWidth Or xHeight >= maxHeight Or it > 15
             xWidth = 0
             xHeight = 0
             ' Same fitting as TextToImage, except that lines are measured trimmed and every line is
             ' left-aligned.
             For i = 0 To UBound(alltext)
-                myFont = New Font(FontName, Fontsizelist(it), fontStlye)
+                myFont = New Font(FontName, Fontsizelist(it), fntstl)
                 size = xGr.MeasureString(alltext(i).Trim, myFont)
                 myFont.Dispose()
                 If size.Width > xWidth Then
@@ -748,7 +746,7 @@ noway:
         yPos = 0
 
         For i = 0 To UBound(alltext)
-            myFont = New Font(FontName, Fontsizelist(it), fontStlye)
+            myFont = New Font(FontName, Fontsizelist(it), fntstl)
             size = xGr.MeasureString(alltext(i).Trim, myFont)
             xPos = 0
             gr.DrawString(alltext(i).Trim, myFont, br, xPos, yPos)
