@@ -135,13 +135,13 @@ Public Class ctlTextOrImage
         ' Clearing the text first lets the check after the loop tell whether any family matched.
         ComboBoxFont.Text = ""
         ComboBoxFont.Items.Clear()
-        Dim mmfontfamilies As FontFamily
-        For Each mmfontfamilies In afontFamilies
-            ComboBoxFont.Items.Add(mmfontfamilies.Name) 'add the fonts to the dropdown
+        Dim InstalledFamily As FontFamily
+        For Each InstalledFamily In afontFamilies
+            ComboBoxFont.Items.Add(InstalledFamily.Name) 'add the fonts to the dropdown
             ' Keeps the loop going while zFontName is still Nothing, as before SetFontName is
             ' called; no family is then preselected for that entry.
             On Error Resume Next
-            If mmfontfamilies.Name.ToLower = zFontName.ToLower Then ComboBoxFont.Text = mmfontfamilies.Name
+            If InstalledFamily.Name.ToLower = zFontName.ToLower Then ComboBoxFont.Text = InstalledFamily.Name
         Next
         FontsCol.Dispose()
 

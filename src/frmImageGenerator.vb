@@ -28,15 +28,15 @@ Public Class frmImageGenerator
         Dim MiddleHeight As Integer
         Dim TopHeight As Integer
         Dim PaintBrush As SolidBrush
-        Dim SkewedimagePic As Bitmap
+        Dim PicToDraw As Bitmap
         Dim FullBox As Bitmap
         Dim TempBitmap As Bitmap
         Dim SideImage As Bitmap
         Dim Xpos As Integer
         Dim Ypos As Integer
         Dim ProportionFront As Double
-        Dim XPosToRight As Integer
-        Dim YPosToBottom As Integer
+        Dim AlignedXpos As Integer
+        Dim AlignedYpos As Integer
 
         myThickness = AdjustValueToMinMax(mdlBoxSettings.Thickness, 1, 10, BoxThicknessMin, BoxThicknessMax)
         mySideDarkness = AdjustValueToMinMax(mdlBoxSettings.SideDarkness, 0, 10, SideDarknessMin, SideDarknessMax)
@@ -140,14 +140,14 @@ Public Class frmImageGenerator
         If Not (SkewedScreenshot Is Nothing) Then
 
             If mdlBoxSettings.ColorMaskScreenshot Then
-                SkewedimagePic = ApplyColorMask(SkewedScreenshot, mdlBoxSettings.MiddleMaskColor)
+                PicToDraw = ApplyColorMask(SkewedScreenshot, mdlBoxSettings.MiddleMaskColor)
             Else
-                SkewedimagePic = SkewedScreenshot
+                PicToDraw = SkewedScreenshot
             End If
 
             LogoWidth = CInt(((100 - mdlBoxSettings.ScreenShotMargin * 2) / 100) * BlankFront.Width)
             LogoHeight = CInt(((100 - mdlBoxSettings.ScreenShotMargin * 2) / 100) * MiddleHeight)
-            ProportionFront = SkewedimagePic.Width / SkewedimagePic.Height
+            ProportionFront = PicToDraw.Width / PicToDraw.Height
 
             DrawWidth = LogoWidth
             ' The image is fitted width first, then capped by height, keeping its aspect ratio.
@@ -164,25 +164,25 @@ Public Class frmImageGenerator
             Xpos = CInt((BlankFront.Width - DrawWidth) / 2)
             Ypos = CInt(TopHeight + ((MiddleHeight - DrawHeight) / 2))
 
-            SourceRec = New Rectangle(0, 0, SkewedimagePic.Width, SkewedimagePic.Height)
+            SourceRec = New Rectangle(0, 0, PicToDraw.Width, PicToDraw.Height)
             DrawRec = New Rectangle(Xpos, Ypos, DrawWidth, DrawHeight)
             Graph = Graphics.FromImage(BlankFront)
 
             Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
             Graph.SmoothingMode = SmoothingMode.HighQuality
-            Graph.DrawImage(SkewedimagePic, DrawRec, SourceRec, GraphicsUnit.Pixel)
+            Graph.DrawImage(PicToDraw, DrawRec, SourceRec, GraphicsUnit.Pixel)
             Graph.Dispose()
 
             ' Only the result of ApplyColorMask is disposed. Unmasked, SkewedScreenshot itself was
             ' drawn and stays alive.
             If mdlBoxSettings.ColorMaskScreenshot Then
-                SkewedimagePic.Dispose()
+                PicToDraw.Dispose()
             End If
 
         End If
 
         If mdlBoxSettings.MiddleImageIsText Then
-            SkewedimagePic = TextToImage(mdlBoxSettings.MiddleImageText, _
+            PicToDraw = TextToImage(mdlBoxSettings.MiddleImageText, _
                                 mdlBoxSettings.MiddleImageFontName, _
                                 mdlBoxSettings.MiddleImageIsBold, _
                                 mdlBoxSettings.MiddleImageIsItalic, _
@@ -192,14 +192,14 @@ Public Class frmImageGenerator
                                 mdlBoxSettings.FinalImgWidth * PreCreateUpscale, _
                                 mdlBoxSettings.FinalImgHeight * PreCreateUpscale)
         Else
-            SkewedimagePic = mdlBoxSettings.MiddleImage
+            PicToDraw = mdlBoxSettings.MiddleImage
         End If
 
-        If Not (SkewedimagePic Is Nothing) Then
+        If Not (PicToDraw Is Nothing) Then
 
             LogoWidth = CInt(((100 - mdlBoxSettings.MiddleImageMargin * 2) / 100) * BlankFront.Width)
             LogoHeight = CInt(((100 - mdlBoxSettings.MiddleImageMargin * 2) / 100) * MiddleHeight)
-            ProportionFront = SkewedimagePic.Width / SkewedimagePic.Height
+            ProportionFront = PicToDraw.Width / PicToDraw.Height
 
             DrawWidth = LogoWidth
             DrawHeight = CInt(DrawWidth / ProportionFront)
@@ -211,43 +211,43 @@ Public Class frmImageGenerator
             End If
 
             If mdlBoxSettings.MiddleImageAlign = "L" Then
-                XPosToRight = CInt((mdlBoxSettings.MiddleImageMargin / 100) * BlankFront.Width)
+                AlignedXpos = CInt((mdlBoxSettings.MiddleImageMargin / 100) * BlankFront.Width)
             ElseIf mdlBoxSettings.MiddleImageAlign = "C" Then
-                XPosToRight = CInt((BlankFront.Width - DrawWidth) / 2)
+                AlignedXpos = CInt((BlankFront.Width - DrawWidth) / 2)
             Else ' "R" Right align
                 ' Any value other than "L" or "C" is treated as right. The margin is measured from
                 ' the right edge.
-                XPosToRight = BlankFront.Width - (mdlBoxSettings.MiddleImageMargin / 100 * BlankFront.Width) - DrawWidth
+                AlignedXpos = BlankFront.Width - (mdlBoxSettings.MiddleImageMargin / 100 * BlankFront.Width) - DrawWidth
             End If
 
             If mdlBoxSettings.MiddleImageVertAlign = "T" Then
-                YPosToBottom = CInt(TopHeight + (mdlBoxSettings.MiddleImageMargin / 100 * MiddleHeight))
+                AlignedYpos = CInt(TopHeight + (mdlBoxSettings.MiddleImageMargin / 100 * MiddleHeight))
             ElseIf mdlBoxSettings.MiddleImageVertAlign = "C" Then
-                YPosToBottom = CInt(TopHeight + ((MiddleHeight - DrawHeight) / 2))
+                AlignedYpos = CInt(TopHeight + ((MiddleHeight - DrawHeight) / 2))
             Else 'B Bottom Align
-                YPosToBottom = CInt(TopHeight + MiddleHeight - (mdlBoxSettings.MiddleImageMargin / 100 * MiddleHeight) - DrawHeight)
+                AlignedYpos = CInt(TopHeight + MiddleHeight - (mdlBoxSettings.MiddleImageMargin / 100 * MiddleHeight) - DrawHeight)
             End If
 
-            SourceRec = New Rectangle(0, 0, SkewedimagePic.Width, SkewedimagePic.Height)
-            DrawRec = New Rectangle(XPosToRight, YPosToBottom, DrawWidth, DrawHeight)
+            SourceRec = New Rectangle(0, 0, PicToDraw.Width, PicToDraw.Height)
+            DrawRec = New Rectangle(AlignedXpos, AlignedYpos, DrawWidth, DrawHeight)
 
             Graph = Graphics.FromImage(BlankFront)
 
             Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
             Graph.SmoothingMode = SmoothingMode.HighQuality
-            Graph.DrawImage(SkewedimagePic, DrawRec, SourceRec, GraphicsUnit.Pixel)
+            Graph.DrawImage(PicToDraw, DrawRec, SourceRec, GraphicsUnit.Pixel)
             Graph.Dispose()
 
             ' Only a bitmap made by TextToImage is disposed. MiddleImage belongs to the settings
             ' and is left alone.
             If mdlBoxSettings.MiddleImageIsText = True Then
-                SkewedimagePic.Dispose()
+                PicToDraw.Dispose()
             End If
 
         End If
 
         If mdlBoxSettings.FrontTitleIsText Then
-            SkewedimagePic = TextToImage(mdlBoxSettings.FrontTitleText, _
+            PicToDraw = TextToImage(mdlBoxSettings.FrontTitleText, _
                                 mdlBoxSettings.FrontTitleFontName, _
                                 mdlBoxSettings.FrontTitleIsBold, _
                                 mdlBoxSettings.FrontTitleIsItalic, _
@@ -257,15 +257,15 @@ Public Class frmImageGenerator
                                 mdlBoxSettings.FinalImgWidth * PreCreateUpscale, _
                                 mdlBoxSettings.FinalImgHeight * PreCreateUpscale)
         Else
-            SkewedimagePic = mdlBoxSettings.FrontTitleLogo
+            PicToDraw = mdlBoxSettings.FrontTitleLogo
         End If
 
-        If Not (SkewedimagePic Is Nothing) Then
+        If Not (PicToDraw Is Nothing) Then
 
             LogoWidth = CInt(((100 - mdlBoxSettings.FrontLogoMargin * 2) / 100) * BlankFront.Width)
             ' The front title is fitted into the top band only.
             LogoHeight = CInt(((100 - mdlBoxSettings.FrontLogoMargin * 2) / 100) * TopHeight)
-            ProportionFront = SkewedimagePic.Width / SkewedimagePic.Height
+            ProportionFront = PicToDraw.Width / PicToDraw.Height
 
             DrawWidth = LogoWidth
             DrawHeight = CInt(DrawWidth / ProportionFront)
@@ -277,38 +277,38 @@ Public Class frmImageGenerator
             End If
 
             If mdlBoxSettings.FrontLogoAlign = "L" Then
-                XPosToRight = CInt((mdlBoxSettings.FrontLogoMargin / 100) * BlankFront.Width)
+                AlignedXpos = CInt((mdlBoxSettings.FrontLogoMargin / 100) * BlankFront.Width)
             ElseIf mdlBoxSettings.FrontLogoAlign = "C" Then
-                XPosToRight = CInt((BlankFront.Width - DrawWidth) / 2)
+                AlignedXpos = CInt((BlankFront.Width - DrawWidth) / 2)
             Else
-                XPosToRight = BlankFront.Width - (mdlBoxSettings.FrontLogoMargin / 100 * BlankFront.Width) - DrawWidth
+                AlignedXpos = BlankFront.Width - (mdlBoxSettings.FrontLogoMargin / 100 * BlankFront.Width) - DrawWidth
             End If
 
             If mdlBoxSettings.FrontLogoVertAlign = "T" Then
-                YPosToBottom = CInt(mdlBoxSettings.FrontLogoMargin / 100 * TopHeight)
+                AlignedYpos = CInt(mdlBoxSettings.FrontLogoMargin / 100 * TopHeight)
             ElseIf mdlBoxSettings.FrontLogoVertAlign = "C" Then
-                YPosToBottom = CInt((TopHeight - DrawHeight) / 2)
+                AlignedYpos = CInt((TopHeight - DrawHeight) / 2)
             Else
-                YPosToBottom = CInt(TopHeight - (mdlBoxSettings.FrontLogoMargin / 100 * TopHeight) - DrawHeight)
+                AlignedYpos = CInt(TopHeight - (mdlBoxSettings.FrontLogoMargin / 100 * TopHeight) - DrawHeight)
             End If
 
-            SourceRec = New Rectangle(0, 0, SkewedimagePic.Width, SkewedimagePic.Height)
-            DrawRec = New Rectangle(XPosToRight, YPosToBottom, DrawWidth, DrawHeight)
+            SourceRec = New Rectangle(0, 0, PicToDraw.Width, PicToDraw.Height)
+            DrawRec = New Rectangle(AlignedXpos, AlignedYpos, DrawWidth, DrawHeight)
 
             Graph = Graphics.FromImage(BlankFront)
             Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
             Graph.SmoothingMode = SmoothingMode.HighQuality
-            Graph.DrawImage(SkewedimagePic, DrawRec, SourceRec, GraphicsUnit.Pixel)
+            Graph.DrawImage(PicToDraw, DrawRec, SourceRec, GraphicsUnit.Pixel)
             Graph.Dispose()
 
             If mdlBoxSettings.FrontTitleIsText = True Then
-                SkewedimagePic.Dispose()
+                PicToDraw.Dispose()
             End If
 
         End If
 
         If mdlBoxSettings.BottomTitleIsText Then
-            SkewedimagePic = TextToImage(mdlBoxSettings.BottomTitleText, _
+            PicToDraw = TextToImage(mdlBoxSettings.BottomTitleText, _
                                 mdlBoxSettings.BottomTitleFontName, _
                                 mdlBoxSettings.BottomTitleIsBold, _
                                 mdlBoxSettings.BottomTitleIsItalic, _
@@ -318,15 +318,15 @@ Public Class frmImageGenerator
                                 mdlBoxSettings.FinalImgWidth * PreCreateUpscale, _
                                 mdlBoxSettings.FinalImgHeight * PreCreateUpscale)
         Else
-            SkewedimagePic = mdlBoxSettings.BottomTitleLogo
+            PicToDraw = mdlBoxSettings.BottomTitleLogo
         End If
 
-        If Not (SkewedimagePic Is Nothing) Then
+        If Not (PicToDraw Is Nothing) Then
 
             LogoWidth = CInt(((100 - mdlBoxSettings.BottomLogoMargin * 2) / 100) * BlankFront.Width)
             ' The bottom band is whatever height remains after the top and middle bands.
             LogoHeight = CInt(((100 - mdlBoxSettings.BottomLogoMargin * 2) / 100) * (BlankFront.Height - MiddleHeight - TopHeight))
-            ProportionFront = SkewedimagePic.Width / SkewedimagePic.Height
+            ProportionFront = PicToDraw.Width / PicToDraw.Height
 
             DrawWidth = LogoWidth
             DrawHeight = CInt(DrawWidth / ProportionFront)
@@ -338,32 +338,32 @@ Public Class frmImageGenerator
             End If
 
             If mdlBoxSettings.BottomLogoAlign = "L" Then
-                XPosToRight = CInt((mdlBoxSettings.BottomLogoMargin / 100) * BlankFront.Width)
+                AlignedXpos = CInt((mdlBoxSettings.BottomLogoMargin / 100) * BlankFront.Width)
             ElseIf mdlBoxSettings.BottomLogoAlign = "C" Then
-                XPosToRight = CInt((BlankFront.Width - DrawWidth) / 2)
+                AlignedXpos = CInt((BlankFront.Width - DrawWidth) / 2)
             Else
-                XPosToRight = BlankFront.Width - (mdlBoxSettings.BottomLogoMargin / 100 * BlankFront.Width) - DrawWidth
+                AlignedXpos = BlankFront.Width - (mdlBoxSettings.BottomLogoMargin / 100 * BlankFront.Width) - DrawWidth
             End If
 
             If mdlBoxSettings.BottomLogoVertAlign = "T" Then
-                YPosToBottom = CInt(TopHeight + MiddleHeight + mdlBoxSettings.BottomLogoMargin / 100 * (BlankFront.Height - MiddleHeight - TopHeight))
+                AlignedYpos = CInt(TopHeight + MiddleHeight + mdlBoxSettings.BottomLogoMargin / 100 * (BlankFront.Height - MiddleHeight - TopHeight))
             ElseIf mdlBoxSettings.BottomLogoVertAlign = "C" Then
-                YPosToBottom = CInt(TopHeight + MiddleHeight + ((BlankFront.Height - TopHeight - MiddleHeight - DrawHeight) / 2))
+                AlignedYpos = CInt(TopHeight + MiddleHeight + ((BlankFront.Height - TopHeight - MiddleHeight - DrawHeight) / 2))
             Else
-                YPosToBottom = CInt(BlankFront.Height - mdlBoxSettings.BottomLogoMargin / 100 * (BlankFront.Height - MiddleHeight - TopHeight) - DrawHeight)
+                AlignedYpos = CInt(BlankFront.Height - mdlBoxSettings.BottomLogoMargin / 100 * (BlankFront.Height - MiddleHeight - TopHeight) - DrawHeight)
             End If
 
-            SourceRec = New Rectangle(0, 0, SkewedimagePic.Width, SkewedimagePic.Height)
-            DrawRec = New Rectangle(XPosToRight, YPosToBottom, DrawWidth, DrawHeight)
+            SourceRec = New Rectangle(0, 0, PicToDraw.Width, PicToDraw.Height)
+            DrawRec = New Rectangle(AlignedXpos, AlignedYpos, DrawWidth, DrawHeight)
 
             Graph = Graphics.FromImage(BlankFront)
             Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
             Graph.SmoothingMode = SmoothingMode.HighQuality
-            Graph.DrawImage(SkewedimagePic, DrawRec, SourceRec, GraphicsUnit.Pixel)
+            Graph.DrawImage(PicToDraw, DrawRec, SourceRec, GraphicsUnit.Pixel)
             Graph.Dispose()
 
             If mdlBoxSettings.BottomTitleIsText = True Then
-                SkewedimagePic.Dispose()
+                PicToDraw.Dispose()
             End If
 
         End If
@@ -391,10 +391,10 @@ Public Class frmImageGenerator
 
             ' RotateFlip turns a bitmap in place. The copy keeps the settings' SideTitleLogo from
             ' being turned again on every run.
-            SkewedimagePic = CType(TempBitmap.Clone, Bitmap)
-            SkewedimagePic.RotateFlip(RotateFlipType.Rotate90FlipNone)
+            PicToDraw = CType(TempBitmap.Clone, Bitmap)
+            PicToDraw.RotateFlip(RotateFlipType.Rotate90FlipNone)
 
-            ProportionFront = SkewedimagePic.Width / SkewedimagePic.Height
+            ProportionFront = PicToDraw.Width / PicToDraw.Height
 
             DrawWidth = LogoWidth
             DrawHeight = CInt(DrawWidth / ProportionFront)
@@ -418,21 +418,21 @@ Public Class frmImageGenerator
                 Ypos = CInt(TopHeight + MiddleHeight - (0.05 * MiddleHeight) - DrawHeight)
             End If
 
-            SourceRec = New Rectangle(0, 0, SkewedimagePic.Width, SkewedimagePic.Height)
+            SourceRec = New Rectangle(0, 0, PicToDraw.Width, PicToDraw.Height)
             DrawRec = New Rectangle(Xpos, Ypos, DrawWidth, DrawHeight)
 
             Graph = Graphics.FromImage(BlankLeftSide)
             Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
             Graph.SmoothingMode = SmoothingMode.HighQuality
-            Graph.DrawImage(SkewedimagePic, DrawRec, SourceRec, GraphicsUnit.Pixel)
+            Graph.DrawImage(PicToDraw, DrawRec, SourceRec, GraphicsUnit.Pixel)
             Graph.Dispose()
 
             ' The title goes on both sides because which side is shown is decided below.
             Graph = Graphics.FromImage(BlankRightSide)
             Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
             Graph.SmoothingMode = SmoothingMode.HighQuality
-            Graph.DrawImage(SkewedimagePic, DrawRec, SourceRec, GraphicsUnit.Pixel)
-            SkewedimagePic.Dispose()
+            Graph.DrawImage(PicToDraw, DrawRec, SourceRec, GraphicsUnit.Pixel)
+            PicToDraw.Dispose()
             Graph.Dispose()
 
             If mdlBoxSettings.SideTitleIsText = True Then
@@ -550,41 +550,41 @@ Public Class frmImageGenerator
             Return
         End If
 
-        Dim SkewedScreenshot1 As Bitmap
-        Dim TempLandscape As Bitmap
+        Dim CroppedScreenshot As Bitmap
+        Dim WarpedScreenshot As Bitmap
         Dim CanvasRec As Rectangle
         Dim DrawRec As Rectangle
         Dim Graph As Graphics
-        Dim RotatedImage As Bitmap
+        Dim SqueezedImage As Bitmap
 
-        TempLandscape = ShrinkToLeft(SmallScreenshot, ScreenshotShrinkStep)
+        WarpedScreenshot = ShrinkToLeft(SmallScreenshot, ScreenshotShrinkStep)
 
         ' Squeezes the warped screenshot to 75% of its width.
-        RotatedImage = New Bitmap(CInt(0.75 * TempLandscape.Width), TempLandscape.Height, PixelFormat.Format32bppArgb)
-        CanvasRec = New Rectangle(0, 0, TempLandscape.Width, TempLandscape.Height)
-        DrawRec = New Rectangle(0, 0, RotatedImage.Width, RotatedImage.Height)
-        Graph = Graphics.FromImage(RotatedImage)
+        SqueezedImage = New Bitmap(CInt(0.75 * WarpedScreenshot.Width), WarpedScreenshot.Height, PixelFormat.Format32bppArgb)
+        CanvasRec = New Rectangle(0, 0, WarpedScreenshot.Width, WarpedScreenshot.Height)
+        DrawRec = New Rectangle(0, 0, SqueezedImage.Width, SqueezedImage.Height)
+        Graph = Graphics.FromImage(SqueezedImage)
 
-        Graph.DrawImage(TempLandscape, DrawRec, CanvasRec, GraphicsUnit.Pixel)
+        Graph.DrawImage(WarpedScreenshot, DrawRec, CanvasRec, GraphicsUnit.Pixel)
         Graph.Dispose()
 
         ' The canvas is three times each size and the image is drawn offset by one full size,
         ' leaving room for the rotation about the canvas origin.
-        SkewedScreenshot = New Bitmap(RotatedImage.Width * 3, RotatedImage.Height * 3, PixelFormat.Format32bppArgb)
+        SkewedScreenshot = New Bitmap(SqueezedImage.Width * 3, SqueezedImage.Height * 3, PixelFormat.Format32bppArgb)
         Graph = Graphics.FromImage(SkewedScreenshot)
 
         ' The transform must be set before DrawImage for the tilt to apply.
         Graph.RotateTransform(9)
-        Graph.DrawImage(RotatedImage, RotatedImage.Width, RotatedImage.Height)
-        SkewedScreenshot1 = AutoCropImage(SkewedScreenshot)
+        Graph.DrawImage(SqueezedImage, SqueezedImage.Width, SqueezedImage.Height)
+        CroppedScreenshot = AutoCropImage(SkewedScreenshot)
 
         Graph.Dispose()
         ' SmallScreenshot is disposed here and must be resized again before any later call.
         SmallScreenshot.Dispose()
-        TempLandscape.Dispose()
-        RotatedImage.Dispose()
+        WarpedScreenshot.Dispose()
+        SqueezedImage.Dispose()
 
-        SkewedScreenshot = SkewedScreenshot1
+        SkewedScreenshot = CroppedScreenshot
 
     End Sub
 
